@@ -1,0 +1,2 @@
+Public Class RouteBox
+End Class
