@@ -54,7 +54,10 @@ Public Class ShowBox
         ' argument.
         UrlT.Api = DGV.Rows(UrlT.Index).Cells("api").Value
         UrlT.Regex = DGV.Rows(UrlT.Index).Cells("regex").Value
-        DGV.Rows(UrlT.Index).Cells("ShortUrl").Value = Functions.GetShortUrl(UrlT)
+        Dim Res As String = Functions.GetShortUrl(UrlT)
+        ' The rows' workers hand their links to the UI thread: several workers writing to the grid
+        ' at once corrupt the drawing library's memory under Mono and end the program.
+        Invoke(Sub() DGV.Rows(UrlT.Index).Cells("ShortUrl").Value = Res)
     End Sub
     Private Sub DGV_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV.CellClick
         Dim DGV As DataGridView = sender
