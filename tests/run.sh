@@ -22,7 +22,7 @@ done
 export http_proxy=http://127.0.0.1:8771 NEWER_PROXY=http://127.0.0.1:8772 Userprofile=$WORK/home
 mkdir -p "$Userprofile"
 # The runner may hang after its summary while Mono's Windows Forms thread winds down, so its
-# output is watched and it is ended once the summary is out.
+# output is watched and it is ended once the summary is out (or after 15 minutes without one).
 DISPLAY_NO=71
 while [ -e /tmp/.X$DISPLAY_NO-lock ]; do DISPLAY_NO=$((DISPLAY_NO + 1)); done
 Xvfb :$DISPLAY_NO -screen 0 1024x768x24 -nolisten tcp > /dev/null 2>&1 &
@@ -31,7 +31,8 @@ export DISPLAY=:$DISPLAY_NO
 until [ -e /tmp/.X11-unix/X$DISPLAY_NO ]; do sleep 0.2; done
 mono "$RUNNER" "$OUT/V4.Tests.dll" -noappdomain -parallel none -verbose > "$WORK/out.log" 2>&1 &
 RUN=$!
-until grep -q 'Total: ' "$WORK/out.log" || ! kill -0 $RUN 2>/dev/null; do sleep 1; done
+WAITED=0
+until grep -q 'Total: ' "$WORK/out.log" || ! kill -0 $RUN 2>/dev/null || [ $WAITED -ge 900 ]; do sleep 1; WAITED=$((WAITED + 1)); done
 sleep 1
 cat "$WORK/out.log"
 LINE=$(grep 'Total: ' "$WORK/out.log" | tail -1)
