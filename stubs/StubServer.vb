@@ -111,29 +111,29 @@ Module StubServer
             Case "ajaxGetUrlSetting"
                 Dim Link = Body("surl")
                 If Link IsNot Nothing AndAlso Not Records.ContainsKey(Link) Then Link = Target(Link)
-                If Link Is Nothing OrElse Not Records.ContainsKey(Link) OrElse Records(Link).Email <> Query("email") OrElse Not KeyOf(Query("email"), Query("key")) Then
-                    Answer(Ctx, 200, "{""state"":false,""msg"":""没有找到这个短网址""}")
+                Dim Rec = If(Link IsNot Nothing AndAlso Records.ContainsKey(Link), Records(Link), Nothing)
+                If Not Owns(Rec, Query) Then
+                    Answer(Ctx, 200, Refusal("没有找到这个短网址"))
                     Return
                 End If
-                Dim Rec = Records(Link)
                 Dim Pairs As New List(Of String) From {Pair("sign", Rec.Sign), Pair("longurl", Rec.LongUrl), Pair("shortUrl", Rec.ShortUrl)}
                 Pairs.AddRange(Rec.Rules.Select(Function(r) Pair(r.Key, HttpUtility.UrlEncode(r.Value))))
                 Answer(Ctx, 200, "{" & String.Join(",", Pairs) & "}")
             Case "SaveRule"
                 Dim Rec = Records.Values.FirstOrDefault(Function(r) r.Sign = Body("sign"))
-                If Rec Is Nothing OrElse Rec.Email <> Query("email") OrElse Not KeyOf(Query("email"), Query("key")) Then
-                    Answer(Ctx, 200, "{""state"":false,""msg"":""没有权限修改这个短网址""}")
+                If Not Owns(Rec, Query) Then
+                    Answer(Ctx, 200, Refusal("没有权限修改这个短网址"))
                     Return
                 End If
                 Dim Rules As New Dictionary(Of String, String)
                 For Each Name As String In Body.AllKeys.Where(Function(k) k <> "" AndAlso k <> "email" AndAlso k <> "sign" AndAlso k <> "url")
                     Dim Value = Body(Name)
                     If NumberRules.ContainsKey(Name) AndAlso Not Value.All(AddressOf Char.IsDigit) Then
-                        Answer(Ctx, 200, "{""state"":false,""msg"":""" & NumberRules(Name) & "必须是数字""}")
+                        Answer(Ctx, 200, Refusal(NumberRules(Name) & "必须是数字"))
                         Return
                     End If
                     If Name = "replace_url" AndAlso Not (Value.StartsWith("http://") OrElse Value.StartsWith("https://")) Then
-                        Answer(Ctx, 200, "{""state"":false,""msg"":""替换网址必须以http://开头""}")
+                        Answer(Ctx, 200, Refusal("替换网址必须以http://开头"))
                         Return
                     End If
                     Rules(Name) = Value
@@ -147,6 +147,15 @@ Module StubServer
 
     Function KeyOf(Email As String, Key As String) As Boolean
         Return Key IsNot Nothing AndAlso Keys.ContainsKey(Key) AndAlso Keys(Key) = Email
+    End Function
+
+    ' The record is there and belongs to the e-mail and key that the request names.
+    Function Owns(Rec As Record, Query As Specialized.NameValueCollection) As Boolean
+        Return Rec IsNot Nothing AndAlso Rec.Email = Query("email") AndAlso KeyOf(Query("email"), Query("key"))
+    End Function
+
+    Function Refusal(Msg As String) As String
+        Return "{""state"":false," & Pair("msg", Msg) & "}"
     End Function
 
     ' The address that a link of this stub leads to, or Nothing.
