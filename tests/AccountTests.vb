@@ -5,26 +5,11 @@ Partial Public Class JobTests
     Sub Job03_AccountChecksRegisterAndLogIn()
         Dim Form = App.Started()
         Dim Login = Form.Login1
-        Ui(Sub()
-               Login.UserBox.Text = "user.mail.example"
-               Login.PassBox.Text = "secret"
-           End Sub)
-        Later(Sub() Login.Button1.PerformClick())
-        Assert.Equal("邮箱格式不正确", App.Answer())
-        Ui(Sub()
-               Login.UserBox.Text = User
-               Login.PassBox.Text = ""
-           End Sub)
-        Later(Sub() Login.Button2.PerformClick())
-        Assert.Equal("密码不能为空", App.Answer())
+        Assert.Equal("邮箱格式不正确", Refused(Login, "user.mail.example", "secret", Login.Button1))
+        Assert.Equal("密码不能为空", Refused(Login, User, "", Login.Button2))
 
         Post("http://cuu.so?c=user&a=ajaxLogin", "&email=taken%40mail.example&password=first")
-        Ui(Sub()
-               Login.UserBox.Text = "taken@mail.example"
-               Login.PassBox.Text = "second"
-           End Sub)
-        Later(Sub() Login.Button2.PerformClick())
-        Assert.Equal("此用户名已注册", App.Answer())
+        Assert.Equal("此用户名已注册", Refused(Login, "taken@mail.example", "second", Login.Button2))
         Assert.Equal("", Email)
         Assert.True(Login.Visible)
         Assert.False(Form.TabControl1.Enabled)
@@ -51,6 +36,16 @@ Partial Public Class JobTests
         Assert.Equal("secret", NextStart.PassBox.Text)
         Assert.True(NextStart.CheckBox1.Checked)
     End Sub
+
+    ''' <summary>Fills the boxes, presses the button and returns the message that answers it.</summary>
+    Private Function Refused(Login As Login, Mail As String, Password As String, Pressed As Button) As String
+        Ui(Sub()
+               Login.UserBox.Text = Mail
+               Login.PassBox.Text = Password
+           End Sub)
+        Later(Sub() Pressed.PerformClick())
+        Return App.Answer()
+    End Function
 
     <Fact>
     Sub Job99_ClosingLogsOut()
