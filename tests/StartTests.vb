@@ -14,19 +14,32 @@ Partial Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job02_ANewerVersionClosesTheFormAfterItsQuestion()
-        App.Started()
-        Dim Older As Form1 = Nothing
-        Net.WebRequest.DefaultWebProxy = New Net.WebProxy(Environ("NEWER_PROXY"))
-        Try
-            Ui(Sub()
-                   Older = New Form1()
-                   Older.Show()
-               End Sub)
-            Assert.Equal("软件已经有新的版本,更新后才能使用" & vbNewLine & "是否下载官方最新版本", App.Answer(DialogResult.No))
-            WaitFor(Function() Older.IsDisposed OrElse Not Older.Visible, "the form to close")
-        Finally
-            Net.WebRequest.DefaultWebProxy = New Net.WebProxy(Environ("http_proxy"))
-        End Try
+    Sub Job02_ANewerVersionEndsTheProgramAfterItsQuestion()
+        ' Run as its own process, as a user runs it: the form closes from the update worker's thread.
+        Dim Start As New Diagnostics.ProcessStartInfo("mono", """" & GetType(Form1).Assembly.Location & """") With {.UseShellExecute = False}
+        Start.EnvironmentVariables("http_proxy") = Environ("NEWER_PROXY")
+        Using Program = Diagnostics.Process.Start(Start)
+            Try
+                Dim NoButton = ""
+                WaitFor(Function()
+                            NoButton = Xdotool("search --name ^No$")
+                            Return NoButton <> ""
+                        End Function, "the question")
+                Assert.False(Program.HasExited)
+                Xdotool("mousemove --window " & NoButton & " 10 10 click 1")
+                Assert.True(Program.WaitForExit(30000), "the program did not end after No")
+            Finally
+                If Not Program.HasExited Then Program.Kill()
+            End Try
+        End Using
     End Sub
+
+    Private Function Xdotool(Arguments As String) As String
+        Dim Start As New Diagnostics.ProcessStartInfo("xdotool", Arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using Tool = Diagnostics.Process.Start(Start)
+            Dim Output = Tool.StandardOutput.ReadToEnd().Trim()
+            Tool.WaitForExit()
+            Return Output
+        End Using
+    End Function
 End Class

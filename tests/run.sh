@@ -13,7 +13,7 @@ VER=$(grep -o 'Ver = "[^"]*"' src/Form1.vb | cut -d'"' -f2)
 WORK=$(mktemp -d)
 mono stubs/bin/Debug/net48/StubServer.exe 8771 "$VER" "$RUNNER" > "$WORK/stub.log" 2>&1 &
 STUBS=$!
-mono stubs/bin/Debug/net48/StubServer.exe 8772 99.0 "$RUNNER" > "$WORK/newer.log" 2>&1 &
+mono stubs/bin/Debug/net48/StubServer.exe 8772 99.0 "$OUT/V4.exe" > "$WORK/newer.log" 2>&1 &
 STUBS="$STUBS $!"
 trap 'kill $STUBS $RUN 2>/dev/null; rm -rf "$WORK"' EXIT
 for PORT in 8771 8772; do
