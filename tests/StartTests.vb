@@ -22,7 +22,7 @@ Partial Public Class JobTests
             Try
                 Dim NoButton = ""
                 WaitFor(Function()
-                            NoButton = Xdotool("search --name ^No$")
+                            NoButton = Xdotool("search --onlyvisible --name ^No$")
                             Return NoButton <> ""
                         End Function, "the question")
                 Assert.False(Program.HasExited)
