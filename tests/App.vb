@@ -50,11 +50,11 @@ Module App
     End Function
 
     ''' <summary>Waits for the next message box, answers it and returns its text.</summary>
-    Function Answer(Optional Result As DialogResult = DialogResult.OK) As String
+    Function Answer() As String
         WaitFor(Function() OpenBox() IsNot Nothing, "a message box")
         Dim Box = OpenBox()
         Dim Text = CStr(Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box))
-        Box.BeginInvoke(Sub() Box.DialogResult = Result)
+        Box.BeginInvoke(Sub() Box.DialogResult = DialogResult.OK)
         WaitFor(Function() OpenBox() Is Nothing, "the message box to close")
         Return Text
     End Function
