@@ -26,7 +26,9 @@ Partial Public Class JobTests
                             Return NoButton <> ""
                         End Function, "the question")
                 Assert.False(Program.HasExited)
-                Xdotool("mousemove --window " & NoButton & " 10 10 click 1")
+                ' The press is held a moment, as a hand clicks: Mono was seen to leave No pressed and the
+                ' question up when the release came at once.
+                Xdotool("mousemove --window " & NoButton & " 10 10 mousedown 1 sleep 0.2 mouseup 1")
                 Assert.True(Program.WaitForExit(30000), "the program did not end after No")
             Finally
                 If Not Program.HasExited Then Program.Kill()
