@@ -28,7 +28,7 @@ while [ -e /tmp/.X$DISPLAY_NO-lock ]; do DISPLAY_NO=$((DISPLAY_NO + 1)); done
 Xvfb :$DISPLAY_NO -screen 0 1024x768x24 -nolisten tcp > /dev/null 2>&1 &
 STUBS="$STUBS $!"
 export DISPLAY=:$DISPLAY_NO
-until [ -e /tmp/.X11-unix/X$DISPLAY_NO ]; do sleep 0.2; done
+until xdotool getdisplaygeometry > /dev/null 2>&1; do sleep 0.2; done
 mono "$RUNNER" "$OUT/V4.Tests.dll" -noappdomain -parallel none -verbose > "$WORK/out.log" 2>&1 &
 RUN=$!
 WAITED=0
