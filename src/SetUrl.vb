@@ -21,6 +21,8 @@ Public Class SetUrl
             W = WebReq(W)
             Res = Json_decode(W.Content)
         Catch ex As Exception
+            ' Nothing of the address loaded before is kept, so its rules are neither shown nor saved.
+            Res = Nothing
             MsgBox("获取设置失败，请稍后再尝试")
         End Try
         ' This runs even when the request fails, so each control falls back through its own catch.
@@ -35,6 +37,8 @@ Public Class SetUrl
                 Try
                     If Res(chk.Name) = 1 Then
                         chk.Checked = True
+                    Else
+                        chk.Checked = False
                     End If
                 Catch e As Exception
                     chk.Checked = False
@@ -54,6 +58,8 @@ Public Class SetUrl
                     If Not Res(dateCtrl.Name) = Nothing Then
                         dateCtrl.isChecked = True
                         dateCtrl.Content = Res(dateCtrl.Name)
+                    Else
+                        dateCtrl.isChecked = False
                     End If
                 Catch e As Exception
                     dateCtrl.isChecked = False
@@ -64,7 +70,12 @@ Public Class SetUrl
 
     Public Function SetUrlSetting()
         W.Url = "http://shorturl.example?c=urls&a=SaveRule&email=" & Email & "&key=" & Key
-        ' Needs Res from GetUrlSetting, because sign and longurl come from the loaded settings.
+        ' Needs Res from GetUrlSetting, because sign and longurl come from the loaded settings; after
+        ' a load that failed or was refused nothing is saved.
+        If Res Is Nothing OrElse Not Res.Contains("sign") Then
+            MsgBox("设置失败")
+            Return False
+        End If
         Dim PostData As String = "email=" & Email & "&sign=" & Res("sign") & "&url=" & HttpUtility.UrlEncode(Res("longurl")) & "&"
         Dim ctrl As Control
         ' Each control's Name is both its key in Res and its field name in the body, so renaming a

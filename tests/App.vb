@@ -84,6 +84,17 @@ Module App
         Return GetOrgUrl(Link, True)
     End Function
 
+    ''' <summary>Runs an action with the program's requests sent through another proxy.</summary>
+    Sub Through(Proxy As String, Action As Action)
+        Dim Usual = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy(Proxy)
+        Try
+            Action()
+        Finally
+            Net.WebRequest.DefaultWebProxy = Usual
+        End Try
+    End Sub
+
     ''' <summary>A plain request to the web service, as another client would send it.</summary>
     Function Post(Url As String, Data As String) As String
         Using Client As New Net.WebClient With {.Encoding = Text.Encoding.UTF8}

@@ -44,5 +44,22 @@ Partial Public Class JobTests
         Assert.False(Saved)
         Ui(Sub() Fresh.GetUrlSetting(Link))
         Assert.Equal("5", Fresh.view_time.Content)
+
+        ' A rule turned off elsewhere comes back as 0 or as an empty date, and its box follows.
+        Post("http://shorturl.example?c=urls&a=SaveRule&email=" & Web.HttpUtility.UrlEncode(Email) & "&key=" & Key, "sign=" & Fresh.Res("sign") & "&close=0&start_time=")
+        Ui(Sub() Fresh.GetUrlSetting(Link))
+        Assert.False(Fresh.close.Checked)
+        Assert.False(Fresh.start_time.isChecked)
+
+        ' A load that fails keeps nothing of the link before, and then nothing is saved.
+        Through("http://127.0.0.1:9", Sub()
+                                          ClickCell(Form.ShowBox1.DGV, 0, "openurl")
+                                          Assert.Equal("获取设置失败，请稍后再尝试", App.Answer())
+                                      End Sub)
+        Saved = Nothing
+        Later(Sub() Saved = Rules.SetUrlSetting())
+        Assert.Equal("设置失败", App.Answer())
+        WaitFor(Function() Saved IsNot Nothing, "the refused save")
+        Assert.False(Saved)
     End Sub
 End Class
