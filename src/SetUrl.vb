@@ -15,7 +15,7 @@ Public Class SetUrl
     End Sub
 
     Sub GetUrlSetting(ByVal Url As String)
-        W.Url = "http://shorturl.example?a=ajaxGetUrlSetting&email=" & Email & "&key=" & Key
+        W.Url = "http://shorturl.example?a=ajaxGetUrlSetting&email=" & HttpUtility.UrlEncode(Email) & "&key=" & Key
         W.PostData = "surl=" & Url
         Try
             W = WebReq(W)
@@ -69,14 +69,14 @@ Public Class SetUrl
     End Sub
 
     Public Function SetUrlSetting()
-        W.Url = "http://shorturl.example?c=urls&a=SaveRule&email=" & Email & "&key=" & Key
+        W.Url = "http://shorturl.example?c=urls&a=SaveRule&email=" & HttpUtility.UrlEncode(Email) & "&key=" & Key
         ' Needs Res from GetUrlSetting, because sign and longurl come from the loaded settings; after
         ' a load that failed or was refused nothing is saved.
         If Res Is Nothing OrElse Not Res.Contains("sign") Then
             MsgBox("设置失败")
             Return False
         End If
-        Dim PostData As String = "email=" & Email & "&sign=" & Res("sign") & "&url=" & HttpUtility.UrlEncode(Res("longurl")) & "&"
+        Dim PostData As String = "email=" & HttpUtility.UrlEncode(Email) & "&sign=" & HttpUtility.UrlEncode(Res("sign")) & "&url=" & HttpUtility.UrlEncode(Res("longurl")) & "&"
         Dim ctrl As Control
         ' Each control's Name is both its key in Res and its field name in the body, so renaming a
         ' control changes what is sent. The designer's local qrcode box is included as "qrcode".
