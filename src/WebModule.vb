@@ -39,6 +39,7 @@ Module WebModule
         Dim HttpRes As System.IO.StreamReader
         HttpRes = New System.IO.StreamReader(HttpResp.GetResponseStream, System.Text.Encoding.GetEncoding("UTF-8"))
         Dim web As String = HttpRes.ReadToEnd()
+        HttpResp.Close()
 
         W.Cookies = Cookies
         W.Content = web
@@ -91,18 +92,21 @@ Module WebModule
             Return "输入还原网址错误"
         End Try
 
-        ' Only 301 and 302 count as hops. With Flag set, recursion has no hop limit.
+        ' Only 301 and 302 count as hops. With Flag set, recursion goes on until a hop comes round
+        ' again.
         If HttpResp.StatusCode = Net.HttpStatusCode.MovedPermanently Or HttpResp.StatusCode = Net.HttpStatusCode.Found Then
             Url = HttpResp.Headers.Get("location")
             OrgU.Url = Url
             OrgU.State = HttpResp.StatusCode
+            HttpResp.Close()
             ' The newest hop goes to the front, so UrlList(0) is the last address reached.
             UrlList.Insert(0, OrgU)
-            If Flag Then
+            If Flag AndAlso UrlList.IndexOf(OrgU, 1) = -1 Then
                 GetOrgUrl(Url, Flag)
             End If
 
         End If
+        HttpResp.Close()
         Try
             ' UrlList is not cleared here, so UrlList(0) may come from an earlier call. An empty
             ' list throws and the input Url is returned.

@@ -92,5 +92,24 @@ Partial Public Class JobTests
            End Sub)
         Assert.Equal("输入还原网址错误", Form.TextBox12.Text)
         Assert.Equal(0, Form.RouteBox1.DGV.Rows.Count)
+
+        ' Two links that lead to each other: following stops where a hop comes round again.
+        Using Loops As New Net.HttpListener
+            Loops.Prefixes.Add("http://*:8773/")
+            Loops.Start()
+            Threading.Tasks.Task.Run(Sub()
+                                         Do
+                                             Dim Ctx = Loops.GetContext()
+                                             Ctx.Response.Redirect(If(Ctx.Request.Url.AbsolutePath = "/a", "http://loop.example/b", "http://loop.example/a"))
+                                             Ctx.Response.Close()
+                                         Loop
+                                     End Sub)
+            Through("http://127.0.0.1:8773", Sub() Ui(Sub()
+                                                          Form.TextBox8.Text = "http://loop.example/a"
+                                                          Form.Button10.PerformClick()
+                                                      End Sub))
+        End Using
+        Assert.Equal("http://loop.example/b", Form.TextBox12.Text)
+        Assert.Equal(3, Form.RouteBox1.DGV.Rows.Count)
     End Sub
 End Class
