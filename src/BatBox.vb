@@ -7,21 +7,22 @@ Public Class BatBox
         ' Clear every short cell first so a rerun shows nothing from the last batch.
         For i = 0 To Me.DGV.Rows.Count - 1
 
-            Me.DGV.Rows(i).Cells("ShortUrl").Value = ""
+            Invoke(Sub() Me.DGV.Rows(i).Cells("ShortUrl").Value = "")
         Next
 
 
         For j = 0 To Me.DGV.Rows.Count - 1
-            ur.Url = Me.DGV.Rows(j).Cells("longurl").Value
+            ur.Url = Invoke(Function() Me.DGV.Rows(j).Cells("longurl").Value)
 
             url = CheckUrl(ur.Url)
             ' A non-empty CheckUrl result is shown as is and skips the pause below.
             If url <> "" Then
-                Me.DGV.Rows(j).Cells("ShortUrl").Value = url
+                Invoke(Sub() Me.DGV.Rows(j).Cells("ShortUrl").Value = url)
             Else
 
                 ur.Url = GetMyUrl(New ShortUrl With {.Url = ur.Url})
-                Me.DGV.Rows(j).Cells("ShortUrl").Value = GetShortUrl(ur)
+                Dim Res As String = GetShortUrl(ur)
+                Invoke(Sub() Me.DGV.Rows(j).Cells("ShortUrl").Value = Res)
 
                 ' The pause grows with row position: rows 0 to 29 wait 200 ms, 30 to 59 wait 1000,
                 ' 60 to 89 wait 2000, and from 90 on the wait is capped at 3000.

@@ -44,7 +44,7 @@ Public Class ShowBox
         UrlT = e.Argument
         ' Unticked rows send no request, so their ShortUrl keeps the empty value set before the
         ' run.
-        If DGV.Rows(UrlT.Index).Cells("selected").Value = False Then
+        If Invoke(Function() DGV.Rows(UrlT.Index).Cells("selected").Value) = False Then
             '没有全选
             Exit Sub
 
@@ -52,11 +52,12 @@ Public Class ShowBox
         End If
         ' Api and regex are read back from the hidden cells at run time rather than taken from the
         ' argument.
-        UrlT.Api = DGV.Rows(UrlT.Index).Cells("api").Value
-        UrlT.Regex = DGV.Rows(UrlT.Index).Cells("regex").Value
+        UrlT.Api = Invoke(Function() DGV.Rows(UrlT.Index).Cells("api").Value)
+        UrlT.Regex = Invoke(Function() DGV.Rows(UrlT.Index).Cells("regex").Value)
         Dim Res As String = Functions.GetShortUrl(UrlT)
-        ' The rows' workers hand their links to the UI thread: several workers writing to the grid
-        ' at once corrupt the drawing library's memory under Mono and end the program.
+        ' The rows' workers read their cells and hand their links through the UI thread: several
+        ' workers writing to the grid at once corrupt the drawing library's memory under Mono and end
+        ' the program.
         Invoke(Sub() DGV.Rows(UrlT.Index).Cells("ShortUrl").Value = Res)
     End Sub
     Private Sub DGV_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV.CellClick
@@ -101,10 +102,12 @@ Public Class ShowBox
         Dim UrlT As New UrlTypeStructure
         UrlT.Url = e.Argument
         '清空
-        For i = 0 To DGV.Rows.Count - 1
-            DGV.Rows(i).Cells("ShortUrl").Value = ""
+        Invoke(Sub()
+                   For i = 0 To DGV.Rows.Count - 1
+                       DGV.Rows(i).Cells("ShortUrl").Value = ""
 
-        Next
+                   Next
+               End Sub)
         '清空
         For i = 0 To DGV.Rows.Count - 1
             UrlT.Index = i

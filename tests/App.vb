@@ -20,8 +20,18 @@ Module App
         Ui.SetApartmentState(ApartmentState.STA)
         Ui.Start()
         Assert.True(Shown.WaitOne(60000), "Form1 did not show")
+        AddHandler Main.Login1.VisibleChanged, AddressOf CountOffThread
+        AddHandler Main.ShowBox1.DGV.CellValueChanged, AddressOf CountOffThread
+        AddHandler Main.BatBox1.DGV.CellValueChanged, AddressOf CountOffThread
         Return Main
     End Function
+
+    ''' <summary>How often the login box or a grid's cells changed off the form's thread.</summary>
+    Public OffThread As Integer
+
+    Private Sub CountOffThread(sender As Object, e As EventArgs)
+        If CType(sender, Control).InvokeRequired Then Threading.Interlocked.Increment(OffThread)
+    End Sub
 
     ''' <summary>Runs an action on the form's thread and waits for it.</summary>
     Sub Ui(Action As Action)

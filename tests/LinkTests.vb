@@ -11,6 +11,7 @@ Partial Public Class JobTests
                Grid.Rows(2).Cells("selected").Value = False
            End Sub)
         Assert.True(CBool(Grid.Rows(1).Cells("selected").Value))
+        OffThread = 0
         Later(Sub() Form.Button1.PerformClick())
         WaitFor(Function() Cell(Grid, 0, "ShortUrl") <> "" AndAlso Cell(Grid, 1, "ShortUrl") <> "", "both links")
         Assert.StartsWith("http://tiny.example/", Cell(Grid, 0, "ShortUrl"))
@@ -24,6 +25,11 @@ Partial Public Class JobTests
         Dim Copied As String = Nothing
         Ui(Sub() Copied = Clipboard.GetText())
         Assert.Equal(Cell(Grid, 1, "ShortUrl"), Copied)
+
+        ' A second press clears the links and makes new ones, on the form's thread.
+        Later(Sub() Form.Button1.PerformClick())
+        WaitFor(Function() Cell(Grid, 1, "ShortUrl") <> Copied AndAlso Cell(Grid, 0, "ShortUrl") <> "" AndAlso Cell(Grid, 1, "ShortUrl") <> "", "the new links")
+        Assert.Equal(0, OffThread)
     End Sub
 
     <Fact>
@@ -48,8 +54,10 @@ Partial Public Class JobTests
         Later(Sub() Form.Button4.PerformClick())
         Assert.Equal("请选择短网址类型", App.Answer())
         Ui(Sub() Form.ComboBox1.SelectedIndex = 1)
+        OffThread = 0
         Later(Sub() Form.Button4.PerformClick())
         Assert.Equal("批量生成完毕", App.Answer())
+        Assert.Equal(0, OffThread)
         Assert.Equal(Verdict, Cell(Grid, 1, "ShortUrl"))
         For Each Row In {0, 2}
             Assert.StartsWith("http://link.example/", Cell(Grid, Row, "ShortUrl"))
