@@ -57,7 +57,7 @@ Public Class Login
     Private Sub UserLogin_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles UserLogin.DoWork
         Dim req As New WebModule.WebReqInfo
         req.Url = "http://cuu.so?c=user&a=ajaxLogin"
-        req.PostData = "&email=" & UrlEncode(UserBox.Text) & "&password=" & UrlEncode(PassBox.Text)
+        req.PostData = Invoke(Function() "&email=" & UrlEncode(UserBox.Text) & "&password=" & UrlEncode(PassBox.Text))
 
         Try
             req = WebModule.WebReq(req)
@@ -67,9 +67,9 @@ Public Class Login
         End Try
         If req.Content <> "" Then
             If req.Content.Length = 16 Then
-                Email = UserBox.Text
+                Email = Invoke(Function() UserBox.Text)
                 Key = req.Content
-                Visible = False
+                Invoke(Sub() Visible = False)
             Else
                 MsgBox(req.Content)
             End If
@@ -79,7 +79,7 @@ Public Class Login
     Private Sub UserReg_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles UserReg.DoWork
         Dim req As New WebModule.WebReqInfo
         req.Url = "http://cuu.so?c=user&a=ajaxLogin"
-        req.PostData = "&email=" & UrlEncode(UserBox.Text) & "&password=" & UrlEncode(PassBox.Text)
+        req.PostData = Invoke(Function() "&email=" & UrlEncode(UserBox.Text) & "&password=" & UrlEncode(PassBox.Text))
 
         Try
             req = WebModule.WebReq(req)
@@ -89,9 +89,9 @@ Public Class Login
         End Try
         If req.Content <> "" Then
             If req.Content.Length = 16 Then
-                Email = UserBox.Text
+                Email = Invoke(Function() UserBox.Text)
                 Key = req.Content
-                Visible = False
+                Invoke(Sub() Visible = False)
             ElseIf req.Content = "密码错误" Then
                 MsgBox("此用户名已注册")
             Else

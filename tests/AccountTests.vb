@@ -5,6 +5,7 @@ Partial Public Class JobTests
     Sub Job03_AccountChecksRegisterAndLogIn()
         Dim Form = App.Started()
         Dim Login = Form.Login1
+        OffThread = 0
         Assert.Equal("邮箱格式不正确", Refused(Login, "user.mail.example", "secret", Login.Button1))
         Assert.Equal("密码不能为空", Refused(Login, User, "", Login.Button2))
 
@@ -20,11 +21,12 @@ Partial Public Class JobTests
                Login.CheckBox1.Checked = True
                Login.Button1.PerformClick()
            End Sub)
-        WaitFor(Function() Form.TabControl1.Enabled, "the tabs to be enabled")
+        WaitFor(Function() Form.Text.EndsWith("(" & User & ")"), "the user in the title")
+        Assert.Equal(0, OffThread)
+        Assert.True(Form.TabControl1.Enabled)
         Assert.Equal(User, Email)
         Assert.Equal(16, Key.Length)
         Assert.False(Login.Visible)
-        Assert.EndsWith("(" & User & ")", Form.Text)
         Dim Config = IO.Path.Combine(Environ("Userprofile"), "appdata", "local", "strongman", "config.dat")
         Assert.Equal({User, "secret"}, IO.File.ReadAllLines(Config))
         Dim NextStart As Login = Nothing
