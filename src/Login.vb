@@ -1,6 +1,7 @@
 Imports System.Text.RegularExpressions
 Imports System.Windows.Forms
 Imports System.Web.HttpUtility
+Imports System.Security.Cryptography
 Public Class Login
     Dim SavePath As String = Environ("Userprofile") & "\appdata\local\strongman\"
     Private Sub Button1_Click(sender As System.Object, e As EventArgs) Handles Button1.Click
@@ -15,9 +16,10 @@ Public Class Login
         
 
         '保存配置
+        ' The password is kept encrypted for the current user (DPAPI), never as plain text.
         Dim Config As String
         If CheckBox1.Checked Then
-            Config = UserBox.Text & vbNewLine & PassBox.Text
+            Config = UserBox.Text & vbNewLine & Convert.ToBase64String(ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(PassBox.Text), Nothing, DataProtectionScope.CurrentUser))
         Else
             Config = UserBox.Text
         End If
@@ -31,7 +33,7 @@ Public Class Login
         Try
             Dim sl As String() = IO.File.ReadAllLines(SavePath & "config.dat")
             UserBox.Text = sl(0)
-            PassBox.Text = sl(1)
+            PassBox.Text = System.Text.Encoding.UTF8.GetString(ProtectedData.Unprotect(Convert.FromBase64String(sl(1)), Nothing, DataProtectionScope.CurrentUser))
             CheckBox1.Checked = True
         Catch ex As Exception
             CheckBox1.Checked = False

@@ -28,7 +28,10 @@ Partial Public Class JobTests
         Assert.Equal(16, Key.Length)
         Assert.False(Login.Visible)
         Dim Config = IO.Path.Combine(Environ("Userprofile"), "appdata", "local", "strongman", "config.dat")
-        Assert.Equal({User, "secret"}, IO.File.ReadAllLines(Config))
+        Dim Saved = IO.File.ReadAllLines(Config)
+        Assert.Equal(2, Saved.Length)
+        Assert.Equal(User, Saved(0))
+        Assert.DoesNotContain("secret", Saved(1))
         Dim NextStart As Login = Nothing
         Ui(Sub()
                NextStart = New Login()
