@@ -56,13 +56,14 @@ Public Class InputBox
     End Sub
 
     ''' <summary>
-    ''' This also runs when Content is set in code, so the hint follows programmatic text as well.
+    ''' This also runs when Content is set in code, so the hint follows programmatic text as well; it
+    ''' stays hidden while the box has focus.
     ''' </summary>
     Private Sub TextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox.TextChanged
         If Not sender.text = "" Then
             Me.tips.Visible = False
         Else
-            Me.tips.Visible = True
+            Me.tips.Visible = Not Me.TextBox.Focused
         End If
 
     End Sub
