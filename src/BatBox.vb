@@ -5,10 +5,12 @@ Public Class BatBox
         Dim i, j, sleeptime As Integer
         Dim url As String
         ' Clear every short cell first so a rerun shows nothing from the last batch.
-        For i = 0 To Me.DGV.Rows.Count - 1
+        Invoke(Sub()
+                   For i = 0 To Me.DGV.Rows.Count - 1
 
-            Invoke(Sub() Me.DGV.Rows(i).Cells("ShortUrl").Value = "")
-        Next
+                       Me.DGV.Rows(i).Cells("ShortUrl").Value = ""
+                   Next
+               End Sub)
 
 
         For j = 0 To Me.DGV.Rows.Count - 1

@@ -105,8 +105,9 @@ Module WebModule
                 GetOrgUrl(Url, Flag)
             End If
 
+        Else
+            HttpResp.Close()
         End If
-        HttpResp.Close()
         Try
             ' UrlList is not cleared here, so UrlList(0) may come from an earlier call. An empty
             ' list throws and the input Url is returned.
