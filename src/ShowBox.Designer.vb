@@ -34,8 +34,8 @@ Partial Class ShowBox
         Me.regex = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ShortUrl = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.copyurl = New System.Windows.Forms.DataGridViewButtonColumn()
-        Me.openurl = New System.Windows.Forms.DataGridViewButtonColumn()
         Me.seturl = New System.Windows.Forms.DataGridViewButtonColumn()
+        Me.openurl = New System.Windows.Forms.DataGridViewButtonColumn()
         CType(Me.DGV, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -61,7 +61,7 @@ Partial Class ShowBox
         Me.DGV.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle4
         Me.DGV.ColumnHeadersHeight = 18
         Me.DGV.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.DGV.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.selected, Me.UrlType, Me.Api, Me.regex, Me.ShortUrl, Me.copyurl, Me.openurl, Me.seturl})
+        Me.DGV.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.selected, Me.UrlType, Me.Api, Me.regex, Me.ShortUrl, Me.copyurl, Me.seturl, Me.openurl})
         DataGridViewCellStyle7.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle7.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle7.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
@@ -147,27 +147,27 @@ Partial Class ShowBox
         Me.copyurl.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
         Me.copyurl.Text = "复制"
         '
-        'openurl
-        '
-        Me.openurl.FillWeight = 50.0!
-        Me.openurl.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me.openurl.HeaderText = ""
-        Me.openurl.Name = "openurl"
-        Me.openurl.ReadOnly = True
-        Me.openurl.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.openurl.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
-        Me.openurl.Text = "高级设置"
-        '
         'seturl
         '
-        Me.seturl.FillWeight = 40.0!
+        Me.seturl.FillWeight = 50.0!
         Me.seturl.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.seturl.HeaderText = ""
         Me.seturl.Name = "seturl"
         Me.seturl.ReadOnly = True
         Me.seturl.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
         Me.seturl.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
-        Me.seturl.Text = "测试"
+        Me.seturl.Text = "高级设置"
+        '
+        'openurl
+        '
+        Me.openurl.FillWeight = 40.0!
+        Me.openurl.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.openurl.HeaderText = ""
+        Me.openurl.Name = "openurl"
+        Me.openurl.ReadOnly = True
+        Me.openurl.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.openurl.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
+        Me.openurl.Text = "测试"
         '
         'ShowBox
         '
@@ -193,7 +193,7 @@ Partial Class ShowBox
     Friend WithEvents regex As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ShortUrl As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents copyurl As System.Windows.Forms.DataGridViewButtonColumn
-    Friend WithEvents openurl As System.Windows.Forms.DataGridViewButtonColumn
     Friend WithEvents seturl As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents openurl As System.Windows.Forms.DataGridViewButtonColumn
 
 End Class

@@ -5,7 +5,7 @@ Partial Public Class JobTests
         Dim Rules = Form.SetUrl1
         Dim Link = Cell(Form.ShowBox1.DGV, 1, "ShortUrl")
         Ui(Sub() Form.TabControl1.SelectedTab = Form.TabPage1)
-        ClickCell(Form.ShowBox1.DGV, 1, "openurl")
+        ClickCell(Form.ShowBox1.DGV, 1, "seturl")
         WaitFor(Function() Rules.Res IsNot Nothing, "the loaded rules")
         Assert.StartsWith("http://shortlink.example/", Rules.Res("shortUrl"))
         Assert.Equal(Address, Rules.Res("longurl"))
@@ -53,7 +53,7 @@ Partial Public Class JobTests
 
         ' A load that fails keeps nothing of the link before, and then nothing is saved.
         Through("http://127.0.0.1:9", Sub()
-                                          ClickCell(Form.ShowBox1.DGV, 0, "openurl")
+                                          ClickCell(Form.ShowBox1.DGV, 0, "seturl")
                                           Assert.Equal("获取设置失败，请稍后再尝试", App.Answer())
                                       End Sub)
         Saved = Nothing
