@@ -3,7 +3,7 @@ Public Class BatBox
         Dim ur As New UrlTypeStructure
         ur = e.Argument
         Dim i, j, sleeptime As Integer
-        Dim url As String
+        Dim CheckResult As String
         ' Clear every short cell first so a rerun shows nothing from the last batch.
         Invoke(Sub()
                    For i = 0 To Me.DGV.Rows.Count - 1
@@ -16,10 +16,10 @@ Public Class BatBox
         For j = 0 To Me.DGV.Rows.Count - 1
             ur.Url = Invoke(Function() Me.DGV.Rows(j).Cells("longurl").Value)
 
-            url = CheckUrl(ur.Url)
+            CheckResult = CheckUrl(ur.Url)
             ' A non-empty CheckUrl result is shown as is and skips the pause below.
-            If url <> "" Then
-                Invoke(Sub() Me.DGV.Rows(j).Cells("ShortUrl").Value = url)
+            If CheckResult <> "" Then
+                Invoke(Sub() Me.DGV.Rows(j).Cells("ShortUrl").Value = CheckResult)
             Else
 
                 ur.Url = GetMyUrl(New ShortUrl With {.Url = ur.Url})

@@ -24,8 +24,7 @@ Public Class Form1
             ' ends with a newline. Each line needs three "{split}" fields; a shorter line throws
             ' and aborts loading.
             For i = 0 To Temp.Length - 2
-                Dim Te As Object = Temp(i)
-                Te = Split(Te, "{split}")
+                Dim Te = Split(Temp(i), "{split}")
                 Dim Url As New UrlTypeStructure With {
                     .UrlType = Te(0),
                     .Api = Te(1),
@@ -89,8 +88,8 @@ Public Class Form1
         BatBox1.DGV.Rows.Clear()
         Dim FileText() As String = File.ReadAllLines(OpenFileDialog1.FileName)
         For i = 0 To FileText.Length - 1
-            Dim row = CheckUrl(FileText(i))
-            BatBox1.DGV.Rows.Add(FileText(i), row, "复制", "测试")
+            Dim CheckResult = CheckUrl(FileText(i))
+            BatBox1.DGV.Rows.Add(FileText(i), CheckResult, "复制", "测试")
         Next
     End Sub
 

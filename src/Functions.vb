@@ -70,13 +70,13 @@ Module Functions
         Return Response
     End Function
     Public Function GetShortUrl(ByVal Ut As UrlTypeStructure) As String
-        Dim Matchs, Match As Match
+        Dim ApiMatch, Match As Match
         Dim WebReqInfo As New WebModule.WebReqInfo
         '取api里面的post数据
-        Matchs = Regex.Match(Ut.Api, "(.*?)\{post\}(.*?)\{\/post\}", RegexOptions.Compiled)
+        ApiMatch = Regex.Match(Ut.Api, "(.*?)\{post\}(.*?)\{\/post\}", RegexOptions.Compiled)
         Try
-            WebReqInfo.Url = Matchs.Groups.Item(1).Value
-            WebReqInfo.PostData = Matchs.Groups.Item(2).Value
+            WebReqInfo.Url = ApiMatch.Groups.Item(1).Value
+            WebReqInfo.PostData = ApiMatch.Groups.Item(2).Value
         Catch ex As Exception
             WebReqInfo.Url = Ut.Api
         End Try

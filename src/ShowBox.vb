@@ -29,11 +29,11 @@ Public Class ShowBox
         For index = 0 To Functions.UrlTypes.Count - 1
             Dim UrlT As New UrlTypeStructure
             UrlT = Functions.UrlTypes(index)
-            Dim bool = True
-            If index >= 1 Then bool = False
+            Dim Ticked = True
+            If index >= 1 Then Ticked = False
             ' Values follow the designer column order. The three button labels are also what
             ' DGV_CellClick matches on to tell the buttons apart.
-            DGV.Rows.Add(bool, UrlT.UrlType, UrlT.Api, UrlT.Regex, "", "复制", "高级设置", "测试")
+            DGV.Rows.Add(Ticked, UrlT.UrlType, UrlT.Api, UrlT.Regex, "", "复制", "高级设置", "测试")
             Bw(index) = New System.ComponentModel.BackgroundWorker
             Bw(index).WorkerSupportsCancellation = True
             AddHandler Bw(index).DoWork, AddressOf Me.DoWorks
