@@ -14,7 +14,7 @@ Module WebModule
         Dim encode As System.Text.Encoding
         encode = System.Text.Encoding.GetEncoding("UTF-8")
         If W.PostData Is Nothing Then W.PostData = ""
-        Dim postdatabyte() As Byte = encode.GetBytes(W.PostData.ToString)
+        Dim postdatabyte() As Byte = encode.GetBytes(W.PostData)
         Dim HttpQuest As System.Net.HttpWebRequest
         HttpQuest = CType(System.Net.WebRequest.Create(W.Url), System.Net.HttpWebRequest)
         HttpQuest.KeepAlive = True
@@ -52,15 +52,12 @@ Module WebModule
     ''' For example, CutData("a[x]b", "[", "]") gives "x".
     ''' </summary>
     Public Function CutData(ByVal Content As String, ByVal StartStr As String, ByVal EndStr As String) As String
-        Dim R As String = ""
         Dim TempArr = Split(Content, StartStr, 2)
         If TempArr.Length < 2 Then Return ""
         Content = TempArr(1)
         TempArr = Split(Content, EndStr, 2)
         If TempArr.Length < 2 Then Return ""
-        R = TempArr(0)
-
-        Return R
+        Return TempArr(0)
 
     End Function
     Structure OrgUrlStru
